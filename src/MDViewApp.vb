@@ -82,7 +82,7 @@ Public Class MDViewApp
             Dim MDHTML As String = MD.Transform(MDcontent).Replace("%PAGETITLE%", loadFile)
             Dim MDCompleteDoc As String = MDheader & MDHTML & MDfooter
 
-            Dim tmpFile As String = IO.Path.GetDirectoryName(loadFile) & "/" & IO.Path.GetFileName(loadFile) & "-md.htm"
+            Dim tmpFile As String = IO.Path.GetDirectoryName(IO.Path.GetFullPath(loadFile)) & "/" & IO.Path.GetFileName(loadFile) & "-md.htm"
 
             System.IO.File.WriteAllText(tmpFile, MDCompleteDoc)
 
