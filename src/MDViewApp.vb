@@ -29,8 +29,10 @@ Public Class MDViewApp
 
             Dim fInfo As New IO.FileInfo(MDView.CurrentFilePath)
 
-            If fInfo.Extension = ".md" Or fInfo.Extension = ".mdf" Then
+            If fInfo.Extension.ToLower = ".md" Or fInfo.Extension.ToLower = ".mdf" Then
                 MDView.OpenFile(MDView.CurrentFilePath)
+            Else
+                MDView.LoadSplash()
             End If
         Else
             MDView.LoadSplash()
@@ -73,7 +75,7 @@ Public Class MDViewApp
             Dim MD As New Markdown
 
             'Convert doc to browser formatted
-            Dim MDcontent As String = fileContent.Replace(ControlChars.Cr, ControlChars.CrLf)
+            Dim MDcontent As String = fileContent.Replace(ControlChars.CrLf, ControlChars.Cr).Replace(ControlChars.Cr, ControlChars.CrLf)
 
             'Begin HTML for Browser
             Dim MDheader As String = My.Resources.template

@@ -74,9 +74,10 @@ Public Class JobTests
     <Fact>
     Public Sub OpenFileWritesPageAndTitle()
         Dim app As New MDViewApp
-        Dim file As String = WriteNotes(NewFolder())
+        Dim file As String = WriteNotes(NewFolder(), Sample.Replace(vbLf, vbCrLf))
         app.OpenFile(file)
         Assert.Contains("<h1>Notes</h1>", IO.File.ReadAllText(file & "-md.htm"))
+        Assert.Contains("<li>two</li>", IO.File.ReadAllText(file & "-md.htm"))
         Assert.Equal(file & " - MarkDown Reader LT v1.0.0", app.MainForm.Text)
 
         Dim missing As String = Path.Combine(NewFolder(), "missing.md")
