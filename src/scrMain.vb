@@ -38,16 +38,15 @@ Public Class scrMain
     End Sub
 
     Private Sub WebBrowser1_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles WebBrowser1.PreviewKeyDown
-        ' Raw key codes: 116 is F5, 80 is P, 82 is R. Browser shortcuts are disabled, so these
-        ' keys are handled here.
-        If e.KeyValue = 116 Then
+        ' Browser shortcuts are disabled, so these keys are handled here.
+        If e.KeyValue = Keys.F5 Then
             _app.Refresh()
-        ElseIf e.KeyValue = 80 Then 'print
+        ElseIf e.KeyValue = Keys.P Then 'print
             If e.Control = True Then
                 SetupReportHeaders()
                 WebBrowser1.ShowPrintPreviewDialog()
             End If
-        ElseIf e.KeyValue = 82 Then
+        ElseIf e.KeyValue = Keys.R Then
             If e.Control = True Then
                 _app.Refresh()
             End If
